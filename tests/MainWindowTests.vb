@@ -3,13 +3,6 @@ Imports System.Net
 
 ''' <summary>Jobs of the main window, frmWeb, shown as the program shows it.</summary>
 Public Class MainWindowTests
-    Private Shared Function ShowMain() As frmWeb
-        Dim web = Program.Forms.frmWeb
-        web.Show()
-        Pump()
-        Return web
-    End Function
-
     Private Shared Sub Go(web As frmWeb, address As String)
         web.txtUrl.Text = address
         web.btnGo.PerformClick()
@@ -203,10 +196,9 @@ Public Class MainWindowTests
     <Fact>
     Sub Settings_button_opens_the_settings_window()
         Run(Sub()
-                Dim web = ShowMain()
-                web.btnSettings.PerformClick()
-                Assert.True(Program.Forms.frmSettings.Visible)
-                Assert.Equal(6, Program.Forms.frmSettings.tabGroup.TabPages.Count)
+                Dim settings = OpenSettings()
+                Assert.True(settings.Visible)
+                Assert.Equal(6, settings.tabGroup.TabPages.Count)
             End Sub)
     End Sub
 

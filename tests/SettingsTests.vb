@@ -1,13 +1,5 @@
 ''' <summary>Jobs of the settings window, frmSettings, opened from the main window.</summary>
 Public Class SettingsTests
-    Private Shared Function OpenSettings() As frmSettings
-        Dim web = Program.Forms.frmWeb
-        web.Show()
-        web.btnSettings.PerformClick()
-        Pump()
-        Return Program.Forms.frmSettings
-    End Function
-
     <Fact>
     Sub Saved_home_page_is_where_Home_goes()
         Run(Sub()

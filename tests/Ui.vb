@@ -44,6 +44,21 @@ Module Ui
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
+    ''' <summary>Shows the main window, as the program does at start.</summary>
+    Function ShowMain() As frmWeb
+        Dim web = Program.Forms.frmWeb
+        web.Show()
+        Pump()
+        Return web
+    End Function
+
+    ''' <summary>Opens the settings window with the main window's settings button.</summary>
+    Function OpenSettings() As frmSettings
+        ShowMain().btnSettings.PerformClick()
+        Pump()
+        Return Program.Forms.frmSettings
+    End Function
+
     ''' <summary>Handles the messages posted so far, such as the browser's page arrivals.</summary>
     Sub Pump(Optional milliseconds As Integer = 200)
         Dim until = DateTime.Now.AddMilliseconds(milliseconds)
