@@ -144,21 +144,40 @@ Public Class frmWeb
         Dim webUri As New Uri(txtUrl.Text)
         'show favicon
         If webUri.HostNameType = UriHostNameType.Dns Then
-            Dim WR As WebRequest
-            Dim WP As HttpWebResponse
-            Dim ioStream As System.IO.Stream
-            Dim Icon As Image
             Dim Path As String
 
             Path = "http://" + webUri.Host + "/favicon.ico"
 
-            WR = WebRequest.Create(Path)
-            WP = CType(WR.GetResponse(), HttpWebResponse)
-            ioStream = WP.GetResponseStream()
-            Icon = Image.FromStream(ioStream)
-            PictureBox1.BackgroundImage = Icon
+            ' Fetched on a thread of its own, so that a slow or silent favicon server never freezes the window.
+            Dim Fetch As New Threading.Thread(AddressOf LoadFavicon) With {.IsBackground = True}
+            Fetch.Start(Path)
         End If
 
+    End Sub
+
+    Private Sub LoadFavicon(Path As Object)
+        On Error Resume Next
+        Dim WR As WebRequest
+        Dim WP As HttpWebResponse
+        Dim ioStream As New MemoryStream
+        Dim Icon As Image
+
+        WR = WebRequest.Create(Path)
+        WP = CType(WR.GetResponse(), HttpWebResponse)
+        ' Copied out and closed, so that the connection is free for the next favicon.
+        WP.GetResponseStream().CopyTo(ioStream)
+        WP.Close()
+        ioStream.Position = 0
+        Icon = Image.FromStream(ioStream)
+        BeginInvoke(New Action(Of String, Image)(AddressOf ShowFavicon), Path, Icon)
+    End Sub
+
+    Private Sub ShowFavicon(Path As String, Icon As Image)
+        On Error Resume Next
+        ' An icon that comes after the page has moved to another host is dropped.
+        If Path = "http://" + WebBrowser1.Url.Host + "/favicon.ico" Then
+            PictureBox1.BackgroundImage = Icon
+        End If
     End Sub
     'enum stuff for page zoom
     Private Enum Exec

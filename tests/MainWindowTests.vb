@@ -41,18 +41,37 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Sub Favicon_shows_the_hosts_icon_and_stays_empty_where_it_has_none()
+    Sub Favicon_shows_the_hosts_icon_without_holding_up_the_window_and_stays_empty_where_it_has_none()
         Using server As New FaviconServer()
             Run(Sub()
                     Dim web = ShowMain()
-                    Go(web, "localhost/a.html")
-                    Assert.Equal(New Size(16, 16), web.PictureBox1.BackgroundImage.Size)
+                    For visit = 1 To 3
+                        Go(web, "localhost/a.html")
+                        Assert.Equal(New Size(16, 16), WaitForIcon(web)?.Size)
+                    Next
+                    server.Delay = 1500
+                    Dim clock = Diagnostics.Stopwatch.StartNew()
+                    Go(web, "localhost/b.html")
+                    Assert.InRange(clock.ElapsedMilliseconds, 0, 1000)
+                    Go(web, "blank")
+                    Pump(2000)
+                    Assert.Null(web.PictureBox1.BackgroundImage)
+                    server.Delay = 0
                     server.HasIcon = False
                     Go(web, "localhost/b.html")
+                    Pump(500)
                     Assert.Null(web.PictureBox1.BackgroundImage)
                 End Sub)
         End Using
     End Sub
+
+    Private Shared Function WaitForIcon(web As frmWeb) As Image
+        Dim until = DateTime.Now.AddSeconds(5)
+        Do While web.PictureBox1.BackgroundImage Is Nothing AndAlso DateTime.Now < until
+            Pump(50)
+        Loop
+        Return web.PictureBox1.BackgroundImage
+    End Function
 
     <Fact>
     Sub Back_and_Next_walk_the_history()
@@ -202,10 +221,11 @@ Public Class MainWindowTests
             End Sub)
     End Sub
 
-    ''' <summary>Serves /favicon.ico on port 80 of this machine, where the main window asks for it.</summary>
+    ''' <summary>Serves /favicon.ico on port 80 of this machine, where the main window asks for it, as a static file server does, after a delay if set.</summary>
     Private Class FaviconServer
         Implements IDisposable
         Public HasIcon As Boolean = True
+        Public Delay As Integer
         Private ReadOnly listener As New HttpListener()
 
         Sub New()
@@ -219,7 +239,9 @@ Public Class MainWindowTests
                                         Try
                                             Do
                                                 Dim context = listener.GetContext()
+                                                Thread.Sleep(Delay)
                                                 If HasIcon AndAlso context.Request.Url.AbsolutePath = "/favicon.ico" Then
+                                                    context.Response.ContentLength64 = icon.Length
                                                     context.Response.OutputStream.Write(icon.ToArray(), 0, CInt(icon.Length))
                                                 Else
                                                     context.Response.StatusCode = 404
