@@ -65,8 +65,9 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>Waits for the favicon's own thread; under the test host Mono's requests can queue for seconds.</summary>
     Private Shared Function WaitForIcon(web As frmWeb) As Image
-        Dim until = DateTime.Now.AddSeconds(5)
+        Dim until = DateTime.Now.AddSeconds(30)
         Do While web.PictureBox1.BackgroundImage Is Nothing AndAlso DateTime.Now < until
             Pump(50)
         Loop
