@@ -175,7 +175,7 @@ Public Class frmWeb
     Private Sub ShowFavicon(Path As String, Icon As Image)
         On Error Resume Next
         ' An icon that comes after the page has moved to another host is dropped.
-        If Path = "http://" + WebBrowser1.Url.Host + "/favicon.ico" Then
+        If New Uri(Path).Host = WebBrowser1.Url.Host Then
             PictureBox1.BackgroundImage = Icon
         End If
     End Sub
