@@ -169,7 +169,8 @@ Public Class frmWeb
         WP.Close()
         ioStream.Position = 0
         Icon = Image.FromStream(ioStream)
-        BeginInvoke(New Action(Of String, Image)(AddressOf ShowFavicon), Path, Icon)
+        ' The Navigated handler has already cleared the box, so only an icon that loaded is shown.
+        If Icon IsNot Nothing Then BeginInvoke(New Action(Of String, Image)(AddressOf ShowFavicon), Path, Icon)
     End Sub
 
     Private Sub ShowFavicon(Path As String, Icon As Image)
