@@ -202,7 +202,7 @@ Public Class frmWeb
     ''' 4 and Value = 1 to match the starting "100%" label. Changing the range needs a matching
     ''' branch here.
     ''' </summary>
-    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles trkZoom.Scroll
+    Private Sub trkZoom_Scroll(sender As Object, e As EventArgs) Handles trkZoom.Scroll
         If trkZoom.Value = 0 Then
             On Error Resume Next
             ' ActiveXInstance is typed Object, so ExecWB is late-bound and needs Option Strict
@@ -237,7 +237,7 @@ Public Class frmWeb
         End If
     End Sub
 
-    Private Sub btnBing_Click_1(sender As Object, e As EventArgs) Handles btnBing.Click
+    Private Sub btnBing_Click(sender As Object, e As EventArgs) Handles btnBing.Click
         On Error Resume Next
         ' An empty box opens the engine's front page. Otherwise the terms are escaped so spaces
         ' and & stay inside q, e.g. "a b&c" becomes "a%20b%26c".
@@ -249,7 +249,7 @@ Public Class frmWeb
 
     End Sub
 
-    Private Sub btnGoogle_Click_1(sender As Object, e As EventArgs) Handles btnGoogle.Click
+    Private Sub btnGoogle_Click(sender As Object, e As EventArgs) Handles btnGoogle.Click
         On Error Resume Next
         If txtGoogle.Text = "" Then
             WebBrowser1.Navigate("www.google.com")
@@ -289,7 +289,7 @@ Public Class frmWeb
         Me.Show()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnStopwatch.Click
+    Private Sub btnStopwatch_Click(sender As Object, e As EventArgs) Handles btnStopwatch.Click
         'load stopwatch form
         On Error Resume Next
         frmStopwatch.Show()
