@@ -5,10 +5,6 @@ Public Class frmSettings
         My.Settings.defaulturl = txtHome.Text
         txtHome.Text = My.Settings.defaulturl
 
-
-        txtHome.Text = txtHome.Text
-
-
     End Sub
 
     Private Sub frmSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
